@@ -59,7 +59,7 @@ Partial Class AboutBox1
 		Me.TableLayoutPanel.Controls.Add(Me.LabelCompanyName, 1, 3)
 		Me.TableLayoutPanel.Controls.Add(Me.VisitAMLinkLabel, 0, 5)
 		Me.TableLayoutPanel.Controls.Add(Me.VisitMSLinkLabel, 0, 4)
-		Me.TableLayoutPanel.Controls.Add(Me.TableLayoutPanel1, 1, 6)
+		Me.TableLayoutPanel.Controls.Add(Me.TableLayoutPanel1, 0, 6)
 		Me.TableLayoutPanel.Dock = System.Windows.Forms.DockStyle.Fill
 		Me.TableLayoutPanel.Location = New System.Drawing.Point(9, 9)
 		Me.TableLayoutPanel.Name = "TableLayoutPanel"
