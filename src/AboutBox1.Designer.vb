@@ -235,7 +235,7 @@ Partial Class AboutBox1
 		Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
 		Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
 		Me.CancelButton = Me.OKButton
-		Me.ClientSize = New System.Drawing.Size(474, 356)
+		Me.ClientSize = New System.Drawing.Size(474, 430)
 		Me.Controls.Add(Me.TableLayoutPanel)
 		Me.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 		Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog

@@ -52,4 +52,11 @@ Public NotInheritable Class AboutBox1
 			Me.DialogResult = System.Windows.Forms.DialogResult.OK
 		End If
 	End Sub
+
+	Private Sub VisitMSLinkLabel_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles VisitMSLinkLabel.LinkClicked
+		If e.Button = Windows.Forms.MouseButtons.Left Then
+			_uri = CStr(VisitMSLinkLabel.Tag)
+			Me.DialogResult = System.Windows.Forms.DialogResult.OK
+		End If
+	End Sub
 End Class

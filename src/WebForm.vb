@@ -107,7 +107,7 @@ Public Class WebForm
             If My.Settings.SendTo = 0 Then
                 MenuForm.SaveImage(b, "Webpage Capture")
             Else
-                My.Computer.Clipboard.SetImage(b)
+                My.Computer.Clipboard.SetImage(New Bitmap(b))
             End If
 
             '/*-------------------------------CLEAN-UP--------------------------------*/
