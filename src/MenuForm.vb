@@ -64,11 +64,11 @@ Public Class MenuForm
 
     ''' <summary>
     ''' Saves the image as a PNG: into the images folder as "name yyyy-MM-dd HH-mm-ss.png" when
-    ''' SaveFile is Automatic, else where the user chooses.
+    ''' SaveFile is Automatic, else where the user chooses, starting there.
     ''' </summary>
     Public Sub SaveImage(ByVal image As Bitmap, ByVal name As String)
+        IO.Directory.CreateDirectory(My.Settings.DirectoryPath)
         If My.Settings.SaveFile = SaveFile.Automatic Then
-            IO.Directory.CreateDirectory(My.Settings.DirectoryPath)
             image.Save(IO.Path.Combine(My.Settings.DirectoryPath, name & Now.ToString(" yyyy-MM-dd HH-mm-ss") & ".png"), Imaging.ImageFormat.Png)
         Else
             Using dialog As New SaveFileDialog
