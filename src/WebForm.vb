@@ -107,6 +107,7 @@ Public Class WebForm
             If My.Settings.SendTo = 0 Then
                 MenuForm.SaveImage(b, "Webpage Capture")
             Else
+                ' A copy, since Mono's clipboard keeps the image it is given and b is disposed below.
                 My.Computer.Clipboard.SetImage(New Bitmap(b))
             End If
 

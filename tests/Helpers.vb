@@ -5,6 +5,12 @@
 ''' </summary>
 Module Helpers
 
+    ReadOnly Property Settings As Global.ScreenShot.My.MySettings
+        Get
+            Return Global.ScreenShot.My.MySettings.Default
+        End Get
+    End Property
+
     ''' <summary>
     ''' A new empty folder, with EXPLORER_LOG pointing at a file inside it.
     ''' </summary>

@@ -54,8 +54,8 @@ Public Class MenuFormTests
     <Fact>
     Sub SaveImageAutomaticWritesAPngIntoANewImagesFolder()
         Dim folder As String = Path.Combine(NewFolder(), "images")
-        Global.ScreenShot.My.MySettings.Default.DirectoryPath = folder
-        Global.ScreenShot.My.MySettings.Default.SaveFile = SaveFile.Automatic
+        Settings.DirectoryPath = folder
+        Settings.SaveFile = SaveFile.Automatic
         Using b As New Bitmap(30, 20), menu As New MenuForm
             menu.SaveImage(b, "Test Capture")
         End Using

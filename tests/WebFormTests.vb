@@ -56,10 +56,10 @@ Public Class WebFormTests
     <Fact>
     Sub CaptureSavesTheWholePageAsPng()
         Dim folder As String = NewFolder()
-        Global.ScreenShot.My.MySettings.Default.DirectoryPath = folder
-        Global.ScreenShot.My.MySettings.Default.SaveFile = SaveFile.Automatic
-        Global.ScreenShot.My.MySettings.Default.SendTo = SendTo.File
-        Global.ScreenShot.My.MySettings.Default.PlaySound = True
+        Settings.DirectoryPath = folder
+        Settings.SaveFile = SaveFile.Automatic
+        Settings.SendTo = SendTo.File
+        Settings.PlaySound = True
         Using form As WebForm = Browse(Page(folder, "Long Page", Enumerable.Repeat("A line of the long page", 100).ToArray()))
             Dim whole As Size = form.WebBrowser1.Document.Body.ScrollRectangle.Size
             Assert.True(whole.Height > form.WebBrowser1.Height)
@@ -75,8 +75,8 @@ Public Class WebFormTests
     <Fact>
     Sub CaptureGoesToTheClipboardWhenSendToIsClipboard()
         Dim folder As String = NewFolder()
-        Global.ScreenShot.My.MySettings.Default.DirectoryPath = folder
-        Global.ScreenShot.My.MySettings.Default.SendTo = SendTo.Clipboard
+        Settings.DirectoryPath = folder
+        Settings.SendTo = SendTo.Clipboard
         Clipboard.Clear()
         Using form As WebForm = Browse(Page(folder, "Long Page", "One line"))
             form.CaptureButton.PerformClick()
@@ -89,7 +89,7 @@ Public Class WebFormTests
     Sub FolderButtonOpensTheImagesFolderInExplorer()
         Dim log As String = NewFolder()
         Dim folder As String = Path.Combine(log, "my images")
-        Global.ScreenShot.My.MySettings.Default.DirectoryPath = folder
+        Settings.DirectoryPath = folder
         Using form As New WebForm
             form.ImageFolderButton.PerformClick()
         End Using
