@@ -10,9 +10,9 @@ Public Class MenuForm
     ''' </summary>
     Private Const MotionStep As Integer = 3
     ''' <summary>
-    ''' The direction of the running slide; both False when the menu stands still.
+    ''' True while the menu slides down into view, False while it slides up.
     ''' </summary>
-    Private _up, _down As Boolean
+    Private _down As Boolean
 
 #End Region
 
@@ -45,7 +45,6 @@ Public Class MenuForm
     ''' Starts moving the menu up off screen or down into view; both False stops it.
     ''' </summary>
     Public Sub MenuMotionOn(ByVal up As Boolean, ByVal down As Boolean)
-        _up = up
         _down = down
         MotionTimer.Enabled = (up OrElse down) AndAlso Not InstantMenu
         If InstantMenu AndAlso up Then

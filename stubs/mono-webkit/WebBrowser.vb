@@ -88,8 +88,6 @@ Namespace Mono.WebKit
             Return True
         End Function
 
-        Public ReadOnly Property Initialized As Boolean = True
-
         Public ReadOnly Property Navigation As Engine
             Get
                 Return Me
