@@ -158,19 +158,21 @@ Namespace Mono.WebKit
         End Sub
 
         Public Function Back() As Boolean
-            If CanGoBack Then
+            Dim moves As Boolean = CanGoBack
+            If moves Then
                 _index -= 1
                 Open()
             End If
-            Return CanGoBack
+            Return moves
         End Function
 
         Public Function Forward() As Boolean
-            If CanGoForward Then
+            Dim moves As Boolean = CanGoForward
+            If moves Then
                 _index += 1
                 Open()
             End If
-            Return CanGoForward
+            Return moves
         End Function
 
         Public Sub Home()
