@@ -94,29 +94,31 @@ Public Class WebForm
 
             'the webbrowser control's size is set to the page size, so the whole page is captured
             Dim b As Bitmap = ScreenShot.SCapture.Control(_wb)
-            Application.DoEvents()
+            Try
+                Application.DoEvents()
 
-            ProgressBar1.Visible = False
-            StatusLabel.Text = "Done"
+                ProgressBar1.Visible = False
+                StatusLabel.Text = "Done"
 
-            If My.Settings.PlaySound Then
-                MenuForm.PlaySound()
-            End If
+                If My.Settings.PlaySound Then
+                    MenuForm.PlaySound()
+                End If
 
-            ' 0 matches SendTo.File; any other value goes to the clipboard.
-            If My.Settings.SendTo = 0 Then
-                MenuForm.SaveImage(b, "Webpage Capture")
-            Else
-                ' A copy, since Mono's clipboard keeps the image it is given and b is disposed below.
-                My.Computer.Clipboard.SetImage(New Bitmap(b))
-            End If
-
-            '/*-------------------------------CLEAN-UP--------------------------------*/
-            _wb.Dispose()
-            ' Disposing _wb lets the next ConvertPageToImage create a new browser; b is disposed
-            ' only after it was saved or copied.
-            b.Dispose()
-            CaptureButton.Enabled = True
+                ' 0 matches SendTo.File; any other value goes to the clipboard.
+                If My.Settings.SendTo = 0 Then
+                    MenuForm.SaveImage(b, "Webpage Capture")
+                Else
+                    ' A copy, since Mono's clipboard keeps the image it is given and b is disposed below.
+                    My.Computer.Clipboard.SetImage(New Bitmap(b))
+                End If
+            Finally
+                '/*-------------------------------CLEAN-UP--------------------------------*/
+                _wb.Dispose()
+                ' Disposing _wb, also when saving or copying fails, lets the next ConvertPageToImage
+                ' create a new browser; b is disposed only after it was saved or copied.
+                b.Dispose()
+                CaptureButton.Enabled = True
+            End Try
 
             'make sure the form displays again after the webbrowser copies to the picture
             Activate()
