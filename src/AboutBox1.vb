@@ -39,7 +39,7 @@ Public NotInheritable Class AboutBox1
 			Me.DialogResult = System.Windows.Forms.DialogResult.OK
 		End If
 	End Sub
-	Private Sub UpdateLinkLabel_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles SSOnlineLinkLabel.LinkClicked
+	Private Sub SSOnlineLinkLabel_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles SSOnlineLinkLabel.LinkClicked
 		If e.Button = Windows.Forms.MouseButtons.Left Then
 			_uri = My.Resources.ApplicationUrl
 			Me.DialogResult = System.Windows.Forms.DialogResult.OK
