@@ -16,9 +16,6 @@ Public Enum MessageType
     Box
 End Enum
 
-''' <summary>
-''' File must stay 0, the value WebForm compares the setting against.
-''' </summary>
 Public Enum SendTo
     File
     Clipboard

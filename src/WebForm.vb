@@ -104,8 +104,8 @@ Public Class WebForm
                     MenuForm.PlaySound()
                 End If
 
-                ' 0 matches SendTo.File; any other value goes to the clipboard.
-                If My.Settings.SendTo = 0 Then
+                ' Any other value goes to the clipboard.
+                If My.Settings.SendTo = SendTo.File Then
                     MenuForm.SaveImage(b, "Webpage Capture")
                 Else
                     ' A copy, since Mono's clipboard keeps the image it is given and b is disposed below.
